@@ -190,7 +190,7 @@ namespace nuePartTableFixer
                     file2.Write(pOffset[2, 0]);
                     file2.Write(pOffset[2, 1]);
                     file2.Write(pOffset[2, 2]);
-                    file2.Seek(10, SeekOrigin.Current);
+                    file2.Seek(13, SeekOrigin.Current);
                     //Fourth Partition
                     file2.Write(pOffset[3, 0]);
                     file2.Write(pOffset[3, 1]);
