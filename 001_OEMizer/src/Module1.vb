@@ -1417,7 +1417,7 @@ bail:
         Dim cab As New StreamWriter("OEMizer-BuildDSM.bat", False)
         ' The first two characters of the path root, such as "C:", switch the batch file to the
         ' drive the program runs from before the cd.
-        cab.WriteLine((System.IO.Path.GetPathRoot(My.Application.Info.DirectoryPath)).Substring(0, 2))
+        cab.WriteLine(Left(System.IO.Path.GetPathRoot(My.Application.Info.DirectoryPath), 2))
         cab.WriteLine("cd " + """" + OEM_FOLDER + """")
         ' This path is relative to OEM_FOLDER. The batch file itself is written to the working
         ' directory on every build, textOnly included.
