@@ -5,15 +5,21 @@
 ''' working folder with every navPanel item unchecked.
 ''' </summary>
 Public MustInherit Class OEMizerTest
+    Implements IDisposable
     Protected ReadOnly form As Form1 = OEMizer.My.MyProject.Forms.Form1
+    Private ReadOnly work As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
 
     Public Sub New()
-        Dim work As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
         Directory.CreateDirectory(work)
         Directory.SetCurrentDirectory(work)
         For Each item As ListViewItem In form.navPanel.Items
             item.Checked = False
         Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.SetCurrentDirectory(Path.GetTempPath())
+        Directory.Delete(work, True)
     End Sub
 
     ''' <summary>The text-only RGU with only the given navPanel item checked.</summary>

@@ -1,0 +1,70 @@
+''' <summary>Builds that read the time-zone and provisioning templates through readResource.</summary>
+Public Class TemplateTests
+    Inherits OEMizerTest
+
+    <Fact>
+    Public Sub ChosenTimeZoneWritesOffsetZoneInformationAndNitz()
+        form.setSkipWelcome.Checked = False
+        form.setPreCalStylus.Checked = False
+        form.syncTime.Checked = True
+        form.setTZone.Text = "(GMT-08:00) Pacific Standard Time"
+        Dim rgu As String = Preview(1)
+        Assert.Contains("""GMT_OFFSET""=dword:000001E0", rgu)
+        ' Bias 480 minutes, then "Pacific Standard Time" in UTF-16.
+        Assert.Contains("""HomeDST""=dword:00000001" + vbCrLf + "[HKEY_LOCAL_MACHINE\Time]" + vbCrLf + "  ""TimeZoneInformation""=hex:E0,01,00,00,50,00,61,00", rgu)
+        Assert.Contains("""NITZEnable""=dword:00000001", rgu)
+        Assert.Contains("""SyncSystemTime""=dword:00000001", rgu)
+    End Sub
+
+    <Fact>
+    Public Sub ProvisioningFileHoldsOneFilledBlockPerAccountAndTheUsersText()
+        form.popList.Items.Clear()
+        For Each account As String In {"Home", "Work"}
+            form.popList.Items.Add(New ListViewItem(New String() {account, "me", "POP3", "pop.example.org", "smtp.example.org", "", "Me", "secret", "me@example.org", "", "Never", "1", "True", "alt", "altpass", "", "5", "100"}))
+        Next
+        form.exchangeList.Items.Clear()
+        form.exchangeList.Items.Add(New ListViewItem(New String() {"me", "mail.example.org", "CORP", "secret", "True", "True", "False", "True", "0", "5120", "1024", "0"}))
+        form.sdList.Items.Clear()
+        form.sdList.Items.Add(New ListViewItem(New String() {"Home", "2", "(555) 123-4567"}))
+        form.sdList.Items.Add(New ListViewItem(New String() {"Office", "3", "555-7654"}))
+        form.speedDial.Checked = True
+        form.setDisableData.Checked = True
+        form.setDataProvider.Text = "Sprint"
+        form.provBox.Text = "<wap-provisioningdoc><characteristic type=""Mine""/></wap-provisioningdoc>"
+        form.navPanel.Items(14).Checked = True
+        form.navPanel.Items(15).Checked = True
+        form.navPanel.Items(16).Checked = True
+        Build(7)
+        Dim xml As String = File.ReadAllText("PersonalOEM/mxip_myProv_100.provxml")
+        Assert.Equal(2, Regex.Matches(xml, "type=""EMAIL2""").Count)
+        Assert.Contains("<parm name=""LINGER"" value=""0""/>", xml)
+        Assert.Contains("<parm name=""SMTPALTENABLED"" value=""1""/>", xml)
+        Assert.Equal(1, Regex.Matches(xml, "type=""Sync""").Count)
+        Assert.Contains("<parm name=""Server"" value=""mail.example.org""/>", xml)
+        Assert.Matches("type=""Calendar"">\s*<parm name=""Enabled"" value=""0""/>", xml)
+        Assert.Matches("type=""Home"">\s*<parm name=""Key"" value=""2""/>\s*<parm name=""Tel"" value=""555 1234567""/>", xml)
+        Assert.Contains("type=""Office""", xml)
+        Assert.Contains("<nocharacteristic type=""Sprint Vision""/>", xml)
+        Assert.Contains("<characteristic type=""Mine""/>", xml)
+        Assert.DoesNotMatch("%\w+%", xml)
+        Assert.Equal(1, Regex.Matches(xml, "<wap-provisioningdoc>").Count)
+        Assert.EndsWith("</wap-provisioningdoc>", xml.TrimEnd())
+    End Sub
+
+    <Theory>
+    <InlineData(14, False, False, True)>
+    <InlineData(15, False, False, True)>
+    <InlineData(16, False, False, True)>
+    <InlineData(7, True, False, True)>
+    <InlineData(7, False, True, True)>
+    <InlineData(7, False, False, False)>
+    Public Sub ProvisioningFileIsWrittenOnlyWhenASectionAsksForIt(ByVal section As Integer, ByVal speedDial As Boolean, ByVal disableData As Boolean, ByVal written As Boolean)
+        form.popList.Items.Clear()
+        form.exchangeList.Items.Clear()
+        form.sdList.Items.Clear()
+        form.speedDial.Checked = speedDial
+        form.setDisableData.Checked = disableData
+        Build(section)
+        Assert.Equal(written, File.Exists("PersonalOEM/mxip_myProv_100.provxml"))
+    End Sub
+End Class
