@@ -106,6 +106,8 @@ Partial Class Form1
         Me.setTBClock = New System.Windows.Forms.ComboBox()
         Me.tdyItems = New System.Windows.Forms.ListView()
         Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
+        Me.addTdyItem = New System.Windows.Forms.Button()
+        Me.removeTdyItem = New System.Windows.Forms.Button()
         Me.soundsPanel = New System.Windows.Forms.Panel()
         Me.setSoundEvents = New System.Windows.Forms.CheckBox()
         Me.setSoundPrograms = New System.Windows.Forms.CheckBox()
@@ -118,10 +120,12 @@ Partial Class Form1
         Me.soundList = New System.Windows.Forms.ListView()
         Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader3 = New System.Windows.Forms.ColumnHeader()
+        Me.setSound = New System.Windows.Forms.Button()
         Me.buttonsPanel = New System.Windows.Forms.Panel()
         Me.buttonList = New System.Windows.Forms.ListView()
         Me.ColumnHeader4 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader5 = New System.Windows.Forms.ColumnHeader()
+        Me.setButtonProgram = New System.Windows.Forms.Button()
         Me.lkey = New System.Windows.Forms.CheckBox()
         Me.Label15 = New System.Windows.Forms.Label()
         Me.setSKLeftName = New System.Windows.Forms.TextBox()
@@ -153,6 +157,8 @@ Partial Class Form1
         Me.ColumnHeader6 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader7 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader8 = New System.Windows.Forms.ColumnHeader()
+        Me.addSpeedDial = New System.Windows.Forms.Button()
+        Me.removeSpeedDial = New System.Windows.Forms.Button()
         Me.messagingPanel = New System.Windows.Forms.Panel()
         Me.setSMSUseCallback = New System.Windows.Forms.CheckBox()
         Me.setSMSDeliveryNotify = New System.Windows.Forms.CheckBox()
@@ -220,6 +226,9 @@ Partial Class Form1
         Me.ColumnHeader9 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader10 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader11 = New System.Windows.Forms.ColumnHeader()
+        Me.addFile = New System.Windows.Forms.Button()
+        Me.addShortcut = New System.Windows.Forms.Button()
+        Me.removeFile = New System.Windows.Forms.Button()
         Me.regPanel = New System.Windows.Forms.Panel()
         Me.Label44 = New System.Windows.Forms.Label()
         Me.regBox = New System.Windows.Forms.TextBox()
@@ -244,6 +253,8 @@ Partial Class Form1
         Me.ColumnHeader27 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader28 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader29 = New System.Windows.Forms.ColumnHeader()
+        Me.addPop = New System.Windows.Forms.Button()
+        Me.removePop = New System.Windows.Forms.Button()
         Me.exchangePanel = New System.Windows.Forms.Panel()
         Me.exchangeList = New System.Windows.Forms.ListView()
         Me.ColumnHeader30 = New System.Windows.Forms.ColumnHeader()
@@ -258,6 +269,8 @@ Partial Class Form1
         Me.ColumnHeader39 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader40 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader41 = New System.Windows.Forms.ColumnHeader()
+        Me.addExchange = New System.Windows.Forms.Button()
+        Me.removeExchange = New System.Windows.Forms.Button()
         Me.provPanel = New System.Windows.Forms.Panel()
         Me.Label45 = New System.Windows.Forms.Label()
         Me.provBox = New System.Windows.Forms.TextBox()
@@ -382,6 +395,8 @@ Partial Class Form1
         Me.todayPanel.Controls.Add(Me.Label12)
         Me.todayPanel.Controls.Add(Me.setTBClock)
         Me.todayPanel.Controls.Add(Me.tdyItems)
+        Me.todayPanel.Controls.Add(Me.addTdyItem)
+        Me.todayPanel.Controls.Add(Me.removeTdyItem)
         Me.todayPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.todayPanel.Name = "todayPanel"
         Me.todayPanel.Tag = "Today"
@@ -396,12 +411,14 @@ Partial Class Form1
         Me.soundsPanel.Controls.Add(Me.setSoundHardbuttons)
         Me.soundsPanel.Controls.Add(Me.setIndividualSounds)
         Me.soundsPanel.Controls.Add(Me.soundList)
+        Me.soundsPanel.Controls.Add(Me.setSound)
         Me.soundsPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.soundsPanel.Name = "soundsPanel"
         Me.soundsPanel.Tag = "Sounds"
         'buttonsPanel
         Me.buttonsPanel.AutoScroll = True
         Me.buttonsPanel.Controls.Add(Me.buttonList)
+        Me.buttonsPanel.Controls.Add(Me.setButtonProgram)
         Me.buttonsPanel.Controls.Add(Me.lkey)
         Me.buttonsPanel.Controls.Add(Me.Label15)
         Me.buttonsPanel.Controls.Add(Me.setSKLeftName)
@@ -438,6 +455,8 @@ Partial Class Form1
         Me.phonePanel.Controls.Add(Me.setDataProvider)
         Me.phonePanel.Controls.Add(Me.speedDial)
         Me.phonePanel.Controls.Add(Me.sdList)
+        Me.phonePanel.Controls.Add(Me.addSpeedDial)
+        Me.phonePanel.Controls.Add(Me.removeSpeedDial)
         Me.phonePanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.phonePanel.Name = "phonePanel"
         Me.phonePanel.Tag = "Phone"
@@ -522,6 +541,9 @@ Partial Class Form1
         'filesPanel
         Me.filesPanel.AutoScroll = True
         Me.filesPanel.Controls.Add(Me.filesList)
+        Me.filesPanel.Controls.Add(Me.addFile)
+        Me.filesPanel.Controls.Add(Me.addShortcut)
+        Me.filesPanel.Controls.Add(Me.removeFile)
         Me.filesPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.filesPanel.Name = "filesPanel"
         Me.filesPanel.Tag = "Files"
@@ -536,12 +558,16 @@ Partial Class Form1
         Me.emailPanel.AutoScroll = True
         Me.emailPanel.Controls.Add(Me.popAuthRequired)
         Me.emailPanel.Controls.Add(Me.popList)
+        Me.emailPanel.Controls.Add(Me.addPop)
+        Me.emailPanel.Controls.Add(Me.removePop)
         Me.emailPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.emailPanel.Name = "emailPanel"
         Me.emailPanel.Tag = "Email"
         'exchangePanel
         Me.exchangePanel.AutoScroll = True
         Me.exchangePanel.Controls.Add(Me.exchangeList)
+        Me.exchangePanel.Controls.Add(Me.addExchange)
+        Me.exchangePanel.Controls.Add(Me.removeExchange)
         Me.exchangePanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.exchangePanel.Name = "exchangePanel"
         Me.exchangePanel.Tag = "Exchange"
@@ -716,6 +742,16 @@ Partial Class Form1
         'ColumnHeader1
         Me.ColumnHeader1.Text = "Today Item"
         Me.ColumnHeader1.Width = 120
+        'addTdyItem
+        Me.addTdyItem.AutoSize = True
+        Me.addTdyItem.Location = New System.Drawing.Point(10, 378)
+        Me.addTdyItem.Name = "addTdyItem"
+        Me.addTdyItem.Text = "Import Item"
+        'removeTdyItem
+        Me.removeTdyItem.AutoSize = True
+        Me.removeTdyItem.Location = New System.Drawing.Point(120, 378)
+        Me.removeTdyItem.Name = "removeTdyItem"
+        Me.removeTdyItem.Text = "Remove"
         'setSoundEvents
         Me.setSoundEvents.AutoSize = True
         Me.setSoundEvents.Location = New System.Drawing.Point(10, 10)
@@ -768,6 +804,11 @@ Partial Class Form1
         'ColumnHeader3
         Me.ColumnHeader3.Text = "Sound"
         Me.ColumnHeader3.Width = 120
+        'setSound
+        Me.setSound.AutoSize = True
+        Me.setSound.Location = New System.Drawing.Point(10, 266)
+        Me.setSound.Name = "setSound"
+        Me.setSound.Text = "Set Sound"
         'buttonList
         Me.buttonList.CheckBoxes = True
         Me.buttonList.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader4, Me.ColumnHeader5})
@@ -783,46 +824,51 @@ Partial Class Form1
         'ColumnHeader5
         Me.ColumnHeader5.Text = "Program"
         Me.ColumnHeader5.Width = 120
+        'setButtonProgram
+        Me.setButtonProgram.AutoSize = True
+        Me.setButtonProgram.Location = New System.Drawing.Point(10, 156)
+        Me.setButtonProgram.Name = "setButtonProgram"
+        Me.setButtonProgram.Text = "Set Program"
         'lkey
         Me.lkey.AutoSize = True
-        Me.lkey.Location = New System.Drawing.Point(10, 156)
+        Me.lkey.Location = New System.Drawing.Point(10, 186)
         Me.lkey.Name = "lkey"
         Me.lkey.Text = "Map the left soft key"
         'Label15
         Me.Label15.AutoSize = True
-        Me.Label15.Location = New System.Drawing.Point(10, 183)
+        Me.Label15.Location = New System.Drawing.Point(10, 213)
         Me.Label15.Text = "Left soft key name"
         'setSKLeftName
-        Me.setSKLeftName.Location = New System.Drawing.Point(230, 180)
+        Me.setSKLeftName.Location = New System.Drawing.Point(230, 210)
         Me.setSKLeftName.Name = "setSKLeftName"
         Me.setSKLeftName.Size = New System.Drawing.Size(300, 20)
         'Label16
         Me.Label16.AutoSize = True
-        Me.Label16.Location = New System.Drawing.Point(10, 209)
+        Me.Label16.Location = New System.Drawing.Point(10, 239)
         Me.Label16.Text = "Left soft key program"
         'setSKLeftFunction
-        Me.setSKLeftFunction.Location = New System.Drawing.Point(230, 206)
+        Me.setSKLeftFunction.Location = New System.Drawing.Point(230, 236)
         Me.setSKLeftFunction.Name = "setSKLeftFunction"
         Me.setSKLeftFunction.Size = New System.Drawing.Size(300, 20)
         'rkey
         Me.rkey.AutoSize = True
-        Me.rkey.Location = New System.Drawing.Point(10, 232)
+        Me.rkey.Location = New System.Drawing.Point(10, 262)
         Me.rkey.Name = "rkey"
         Me.rkey.Text = "Map the right soft key"
         'Label17
         Me.Label17.AutoSize = True
-        Me.Label17.Location = New System.Drawing.Point(10, 259)
+        Me.Label17.Location = New System.Drawing.Point(10, 289)
         Me.Label17.Text = "Right soft key name"
         'setSKRightName
-        Me.setSKRightName.Location = New System.Drawing.Point(230, 256)
+        Me.setSKRightName.Location = New System.Drawing.Point(230, 286)
         Me.setSKRightName.Name = "setSKRightName"
         Me.setSKRightName.Size = New System.Drawing.Size(300, 20)
         'Label18
         Me.Label18.AutoSize = True
-        Me.Label18.Location = New System.Drawing.Point(10, 285)
+        Me.Label18.Location = New System.Drawing.Point(10, 315)
         Me.Label18.Text = "Right soft key program"
         'setSKRightFunction
-        Me.setSKRightFunction.Location = New System.Drawing.Point(230, 282)
+        Me.setSKRightFunction.Location = New System.Drawing.Point(230, 312)
         Me.setSKRightFunction.Name = "setSKRightFunction"
         Me.setSKRightFunction.Size = New System.Drawing.Size(300, 20)
         'Label19
@@ -913,6 +959,16 @@ Partial Class Form1
         'ColumnHeader8
         Me.ColumnHeader8.Text = "Phone"
         Me.ColumnHeader8.Width = 120
+        'addSpeedDial
+        Me.addSpeedDial.AutoSize = True
+        Me.addSpeedDial.Location = New System.Drawing.Point(10, 310)
+        Me.addSpeedDial.Name = "addSpeedDial"
+        Me.addSpeedDial.Text = "Add"
+        'removeSpeedDial
+        Me.removeSpeedDial.AutoSize = True
+        Me.removeSpeedDial.Location = New System.Drawing.Point(120, 310)
+        Me.removeSpeedDial.Name = "removeSpeedDial"
+        Me.removeSpeedDial.Text = "Remove"
         'setSMSUseCallback
         Me.setSMSUseCallback.AutoSize = True
         Me.setSMSUseCallback.Location = New System.Drawing.Point(10, 10)
@@ -1189,6 +1245,21 @@ Partial Class Form1
         'ColumnHeader11
         Me.ColumnHeader11.Text = "Destination"
         Me.ColumnHeader11.Width = 120
+        'addFile
+        Me.addFile.AutoSize = True
+        Me.addFile.Location = New System.Drawing.Point(10, 266)
+        Me.addFile.Name = "addFile"
+        Me.addFile.Text = "Add File"
+        'addShortcut
+        Me.addShortcut.AutoSize = True
+        Me.addShortcut.Location = New System.Drawing.Point(120, 266)
+        Me.addShortcut.Name = "addShortcut"
+        Me.addShortcut.Text = "Add Shortcut"
+        'removeFile
+        Me.removeFile.AutoSize = True
+        Me.removeFile.Location = New System.Drawing.Point(230, 266)
+        Me.removeFile.Name = "removeFile"
+        Me.removeFile.Text = "Remove"
         'Label44
         Me.Label44.AutoSize = True
         Me.Label44.Location = New System.Drawing.Point(10, 13)
@@ -1216,7 +1287,7 @@ Partial Class Form1
         'ColumnHeader13
         Me.ColumnHeader13.Text = "User"
         'ColumnHeader14
-        Me.ColumnHeader14.Text = "Type"
+        Me.ColumnHeader14.Text = "Type (POP3/IMAP4)"
         'ColumnHeader15
         Me.ColumnHeader15.Text = "Incoming"
         'ColumnHeader16
@@ -1230,13 +1301,13 @@ Partial Class Form1
         'ColumnHeader20
         Me.ColumnHeader20.Text = "Reply To"
         'ColumnHeader21
-        Me.ColumnHeader21.Text = "Other"
+        Me.ColumnHeader21.Text = "Notes"
         'ColumnHeader22
-        Me.ColumnHeader22.Text = "Linger"
+        Me.ColumnHeader22.Text = "Linger (Never/minutes)"
         'ColumnHeader23
-        Me.ColumnHeader23.Text = "SSL"
+        Me.ColumnHeader23.Text = "SSL (1/0)"
         'ColumnHeader24
-        Me.ColumnHeader24.Text = "Alt SMTP"
+        Me.ColumnHeader24.Text = "Alt SMTP (True/False)"
         'ColumnHeader25
         Me.ColumnHeader25.Text = "SMTP User"
         'ColumnHeader26
@@ -1247,6 +1318,16 @@ Partial Class Form1
         Me.ColumnHeader28.Text = "Retrieve"
         'ColumnHeader29
         Me.ColumnHeader29.Text = "Keep Max"
+        'addPop
+        Me.addPop.AutoSize = True
+        Me.addPop.Location = New System.Drawing.Point(10, 290)
+        Me.addPop.Name = "addPop"
+        Me.addPop.Text = "Add"
+        'removePop
+        Me.removePop.AutoSize = True
+        Me.removePop.Location = New System.Drawing.Point(120, 290)
+        Me.removePop.Name = "removePop"
+        Me.removePop.Text = "Remove"
         'exchangeList
         Me.exchangeList.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader30, Me.ColumnHeader31, Me.ColumnHeader32, Me.ColumnHeader33, Me.ColumnHeader34, Me.ColumnHeader35, Me.ColumnHeader36, Me.ColumnHeader37, Me.ColumnHeader38, Me.ColumnHeader39, Me.ColumnHeader40, Me.ColumnHeader41})
         Me.exchangeList.FullRowSelect = True
@@ -1263,13 +1344,13 @@ Partial Class Form1
         'ColumnHeader33
         Me.ColumnHeader33.Text = "Password"
         'ColumnHeader34
-        Me.ColumnHeader34.Text = "SSL"
+        Me.ColumnHeader34.Text = "Use SSL (True/False)"
         'ColumnHeader35
-        Me.ColumnHeader35.Text = "Mail"
+        Me.ColumnHeader35.Text = "Sync Mail (True/False)"
         'ColumnHeader36
-        Me.ColumnHeader36.Text = "Calendar"
+        Me.ColumnHeader36.Text = "Sync Calendar (True/False)"
         'ColumnHeader37
-        Me.ColumnHeader37.Text = "Contacts"
+        Me.ColumnHeader37.Text = "Sync Contacts (True/False)"
         'ColumnHeader38
         Me.ColumnHeader38.Text = "Peak Frequency"
         'ColumnHeader39
@@ -1277,7 +1358,17 @@ Partial Class Form1
         'ColumnHeader40
         Me.ColumnHeader40.Text = "Mail Body Truncation"
         'ColumnHeader41
-        Me.ColumnHeader41.Text = "Attachments"
+        Me.ColumnHeader41.Text = "Mail Attachments"
+        'addExchange
+        Me.addExchange.AutoSize = True
+        Me.addExchange.Location = New System.Drawing.Point(10, 266)
+        Me.addExchange.Name = "addExchange"
+        Me.addExchange.Text = "Add"
+        'removeExchange
+        Me.removeExchange.AutoSize = True
+        Me.removeExchange.Location = New System.Drawing.Point(120, 266)
+        Me.removeExchange.Name = "removeExchange"
+        Me.removeExchange.Text = "Remove"
         'Label45
         Me.Label45.AutoSize = True
         Me.Label45.Location = New System.Drawing.Point(10, 13)
@@ -1350,6 +1441,8 @@ Partial Class Form1
     Friend WithEvents setTBClock As System.Windows.Forms.ComboBox
     Friend WithEvents tdyItems As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents addTdyItem As System.Windows.Forms.Button
+    Friend WithEvents removeTdyItem As System.Windows.Forms.Button
     Friend WithEvents soundsPanel As System.Windows.Forms.Panel
     Friend WithEvents setSoundEvents As System.Windows.Forms.CheckBox
     Friend WithEvents setSoundPrograms As System.Windows.Forms.CheckBox
@@ -1362,10 +1455,12 @@ Partial Class Form1
     Friend WithEvents soundList As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents setSound As System.Windows.Forms.Button
     Friend WithEvents buttonsPanel As System.Windows.Forms.Panel
     Friend WithEvents buttonList As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents setButtonProgram As System.Windows.Forms.Button
     Friend WithEvents lkey As System.Windows.Forms.CheckBox
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents setSKLeftName As System.Windows.Forms.TextBox
@@ -1397,6 +1492,8 @@ Partial Class Form1
     Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents addSpeedDial As System.Windows.Forms.Button
+    Friend WithEvents removeSpeedDial As System.Windows.Forms.Button
     Friend WithEvents messagingPanel As System.Windows.Forms.Panel
     Friend WithEvents setSMSUseCallback As System.Windows.Forms.CheckBox
     Friend WithEvents setSMSDeliveryNotify As System.Windows.Forms.CheckBox
@@ -1464,6 +1561,9 @@ Partial Class Form1
     Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents addFile As System.Windows.Forms.Button
+    Friend WithEvents addShortcut As System.Windows.Forms.Button
+    Friend WithEvents removeFile As System.Windows.Forms.Button
     Friend WithEvents regPanel As System.Windows.Forms.Panel
     Friend WithEvents Label44 As System.Windows.Forms.Label
     Friend WithEvents regBox As System.Windows.Forms.TextBox
@@ -1488,6 +1588,8 @@ Partial Class Form1
     Friend WithEvents ColumnHeader27 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader28 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader29 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents addPop As System.Windows.Forms.Button
+    Friend WithEvents removePop As System.Windows.Forms.Button
     Friend WithEvents exchangePanel As System.Windows.Forms.Panel
     Friend WithEvents exchangeList As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader30 As System.Windows.Forms.ColumnHeader
@@ -1502,6 +1604,8 @@ Partial Class Form1
     Friend WithEvents ColumnHeader39 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader40 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader41 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents addExchange As System.Windows.Forms.Button
+    Friend WithEvents removeExchange As System.Windows.Forms.Button
     Friend WithEvents provPanel As System.Windows.Forms.Panel
     Friend WithEvents Label45 As System.Windows.Forms.Label
     Friend WithEvents provBox As System.Windows.Forms.TextBox
