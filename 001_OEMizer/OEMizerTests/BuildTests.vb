@@ -29,6 +29,14 @@ Public Class BuildTests
     End Sub
 
     <Fact>
+    Public Sub FirstPreviewWithAProvisioningSectionMakesTheProjectFolder()
+        form.popList.Items.Clear()
+        form.popList.Items.Add(New ListViewItem(New String() {"Home", "me", "POP3", "pop.example.org", "smtp.example.org", "", "Me", "secret", "me@example.org", "", "Never", "1", "False", "", "", "", "5", "100"}))
+        Preview(14)
+        Assert.Contains("pop.example.org", File.ReadAllText("PersonalOEM/mxip_myProv_100.provxml"))
+    End Sub
+
+    <Fact>
     Public Sub SavedSettingsLoadBack()
         form.ownerName.Text = "Jo Smith"
         form.ConfigTxt.Text = "line one" + vbCrLf + "line two"

@@ -1166,6 +1166,8 @@ bail:
         ' item 7 checked together with setDisableData, or item 7 checked together with speedDial.
         ' The provxml file is created only in those cases.
         If Form1.navPanel.Items(14).Checked Or Form1.navPanel.Items(15).Checked Or Form1.navPanel.Items(16).Checked Or Form1.navPanel.Items(7).Checked And Form1.setDisableData.Checked Or Form1.navPanel.Items(7).Checked And Form1.speedDial.Checked Then
+            ' The provxml goes into the project folder in both modes, so a first preview makes it.
+            Directory.CreateDirectory(OEM_FOLDER + Form1.projectFolder.Text)
             Dim sw As New StreamWriter(OEM_FOLDER + Form1.projectFolder.Text + "\mxip_myProv_100.provxml", False, System.Text.Encoding.Default) 'Changing to ANSI resets empty brackets to correct bracket characters.
             sw.WriteLine(PROVXML_START)
 
@@ -1325,8 +1327,9 @@ bail:
         End If
     End Sub
     ''' <summary>
-    ''' textOnly skips folder creation, file copies and option.xml, and writes the config,
-    ''' initflashfiles and RGU outputs as PersonalOEM-* files in the working directory.
+    ''' textOnly skips folder creation (unless rguPROVXML needs the folder for its provxml),
+    ''' file copies and option.xml, and writes the config, initflashfiles and RGU outputs as
+    ''' PersonalOEM-* files in the working directory.
     ''' </summary>
     Public Sub compileRGU(ByVal textOnly As Boolean)
         If Not Directory.Exists(OEM_FOLDER + Form1.projectFolder.Text) And Not textOnly Then
