@@ -36,6 +36,18 @@ Public Class BuildTests
         Assert.Contains("pop.example.org", File.ReadAllText("PersonalOEM/mxip_myProv_100.provxml"))
     End Sub
 
+    <Theory>
+    <InlineData(True)>
+    <InlineData(False)>
+    Public Sub GuidBoxDecidesTheGuidOfTheNextBuild(ByVal ffff As Boolean)
+        form.useFFF.Checked = ffff
+        compileRGU(False)
+        Dim guid As String = Path.GetFileNameWithoutExtension(Directory.GetFiles("PersonalOEM", "*.rgu").Single())
+        Assert.Equal(ffff, guid.StartsWith("ffffffff-"))
+        Assert.True(File.Exists("PersonalOEM/" + guid + ".dsm"))
+        Assert.Contains("<Guid type=""p"">" + guid + "</Guid>", File.ReadAllText("PersonalOEM/option.xml"))
+    End Sub
+
     <Fact>
     Public Sub SavedSettingsLoadBack()
         form.ownerName.Text = "Jo Smith"

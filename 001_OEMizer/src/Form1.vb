@@ -30,6 +30,11 @@ Public Class Form1
         End If
     End Sub
 
+    Private Sub useFFF_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles useFFF.CheckedChanged
+        ' The box decides the GUID of the next build, whether the user ticks it or parseIni does.
+        OEM_Guid = GenerateGUID()
+    End Sub
+
     Private Sub setTapDots_Click(ByVal sender As Object, ByVal e As EventArgs) Handles setTapDots.Click
         Using picker As New ColorDialog
             picker.Color = setTapDots.BackColor

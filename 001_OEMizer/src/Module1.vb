@@ -3,8 +3,8 @@ Imports System.IO
 
 Module Module1
     ''' <summary>
-    ''' Created once when the module loads. The .rgu, the .dsm and the Guid element in option.xml
-    ''' all use it, so they match.
+    ''' Created when the module loads, and again by Form1 whenever useFFF changes. The .rgu, the
+    ''' .dsm and the Guid element in option.xml all use it, so they match.
     ''' </summary>
     Public OEM_Guid As String = GenerateGUID()
     ''' <summary>
