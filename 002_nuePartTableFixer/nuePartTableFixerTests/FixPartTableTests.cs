@@ -74,5 +74,14 @@ namespace nuePartTableFixer
         {
             Assert.Contains("Fatal Error:", Run(Path.Combine(Path.GetTempPath(), Guid.NewGuid() + ".img")));
         }
+
+        [Fact]
+        public void ImageShorterThanTheTableIsAFatalErrorThatClosesTheFile()
+        {
+            string path = Path.GetTempFileName();
+            File.WriteAllBytes(path, new byte[100]);
+            Assert.Contains("Fatal Error:", Run(path));
+            new FileStream(path, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close();
+        }
     }
 }

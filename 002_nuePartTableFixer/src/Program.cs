@@ -21,9 +21,10 @@ namespace nuePartTableFixer
 
         public static void FixPartTable(string input)
         {
+            BinaryReader file = null;
             try
             {
-                BinaryReader file = new BinaryReader(new System.IO.FileStream(input, FileMode.Open, FileAccess.ReadWrite));
+                file = new BinaryReader(new System.IO.FileStream(input, FileMode.Open, FileAccess.ReadWrite));
                 byte[] pTable = new byte[66];
                 int i = 0;
 
@@ -208,6 +209,11 @@ namespace nuePartTableFixer
             catch (Exception e)
             {
                 Console.WriteLine("Fatal Error: " + e.Message);
+            }
+            finally
+            {
+                if (file != null)
+                    file.Close();
             }
         }
     }
