@@ -17,7 +17,7 @@ Public Class BuildTests
         Assert.Contains("<OEMVersion>1.2</OEMVersion>", optionXml)
         Assert.DoesNotContain("<OEMDate>", optionXml)
         Assert.Equal(0, New FileInfo("PersonalOEM/" + OEM_Guid + ".dsm").Length)
-        Assert.Contains("..\Tools\buildDSM.exe PersonalOEM", File.ReadAllText("OEMizer-BuildDSM.bat"))
+        Assert.Contains("..\Tools\buildDSM.exe ""PersonalOEM""", File.ReadAllText("OEMizer-BuildDSM.bat"))
     End Sub
 
     <Fact>

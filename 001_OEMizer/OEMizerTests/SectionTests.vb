@@ -9,7 +9,7 @@ Public Class SectionTests
         form.ConfigTxt.Text = "LOC: \Windows"
         Dim rgu As String = Build(0)
         Assert.Contains("[HKEY_LOCAL_MACHINE\COMM]" + vbCrLf + "  ""AutoRunCFG""=""\\Windows\\config.txt""" + vbCrLf + "  ""AutoRun""=""\\Windows\\autorun.exe""", rgu)
-        Assert.StartsWith("LOC: \Windows", File.ReadAllText("Config.txt"))
+        Assert.StartsWith("LOC: \Windows", File.ReadAllText("PersonalOEM/Config.txt"))
     End Sub
 
     <Fact>
@@ -80,8 +80,8 @@ Public Class SectionTests
         form.soundList.Items(1).SubItems(1).Text = "\Windows\data.wav"
         Dim rgu As String = Preview(4)
         Assert.Contains("""Mute""=dword:00000006" + vbCrLf + "  ""Screen""=dword:00010000" + vbCrLf + "  ""Key""=dword:00010002", rgu)
-        Assert.Contains("[HKEY_CURRENT_USER\ControlPanel\Sounds\RingTone0]" + vbCrLf + "  ""Sound""=""\Windows\ring.wma""", rgu)
-        Assert.Contains("Notifications\{8ddf46e7-56ed-4750-9e58-afc6ce486d03}]" + vbCrLf + "  ""Wave""=""\Windows\data.wav""", rgu)
+        Assert.Contains("[HKEY_CURRENT_USER\ControlPanel\Sounds\RingTone0]" + vbCrLf + "  ""Sound""=""\\Windows\\ring.wma""", rgu)
+        Assert.Contains("Notifications\{8ddf46e7-56ed-4750-9e58-afc6ce486d03}]" + vbCrLf + "  ""Wave""=""\\Windows\\data.wav""", rgu)
     End Sub
 
     <Fact>
@@ -93,7 +93,7 @@ Public Class SectionTests
         form.setSKLeftFunction.Text = "\Windows\cprog.exe"
         form.rkey.Checked = False
         Dim rgu As String = Preview(5)
-        Assert.Contains("[HKEY_LOCAL_MACHINE\Software\Microsoft\Shell\Keys\40C2]" + vbCrLf + "  @=""\Windows\camera.exe""", rgu)
+        Assert.Contains("[HKEY_LOCAL_MACHINE\Software\Microsoft\Shell\Keys\40C2]" + vbCrLf + "  @=""\\Windows\\camera.exe""", rgu)
         Assert.DoesNotContain("40C1", rgu)
         Assert.Contains("Today\Keys\112]" + vbCrLf + "  @=""Phone""" + vbCrLf + "  ""Open""=""\\Windows\\cprog.exe""", rgu)
         Assert.DoesNotContain("Today\Keys\113", rgu)
@@ -184,6 +184,9 @@ Public Class SectionTests
         Assert.Contains("Directory(""\Windows\Start Menu\Programs""):-File(""App.lnk"",""\Windows\App.lnk"")", init)
         Assert.Equal("program", File.ReadAllText("PersonalOEM/app.exe"))
         Assert.StartsWith("23#""\Windows\app.exe""", File.ReadAllText("PersonalOEM/App.lnk"))
+        File.WriteAllText("source.exe", "program 2")
+        compileRGU(False)
+        Assert.Equal("program 2", File.ReadAllText("PersonalOEM/app.exe"))
         form.filesList.Items.Clear()
     End Sub
 

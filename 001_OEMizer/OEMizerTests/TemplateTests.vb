@@ -2,16 +2,19 @@
 Public Class TemplateTests
     Inherits OEMizerTest
 
-    <Fact>
-    Public Sub ChosenTimeZoneWritesOffsetZoneInformationAndNitz()
+    <Theory>
+    <InlineData("(GMT-08:00) Pacific Standard Time", "000001E0", "04", "E0,01,00,00,50,00,61,00")>
+    <InlineData("(GMT-05:00) Eastern Standard Time", "0000012C", "23", "2C,01,00,00,45,00,61,00")>
+    <InlineData("(GMT-06:00) Central Standard Time", "00000168", "14", "68,01,00,00,43,00,65,00")>
+    Public Sub ChosenTimeZoneWritesOffsetZoneInformationAndNitz(ByVal zone As String, ByVal offset As String, ByVal index As String, ByVal information As String)
         form.setSkipWelcome.Checked = False
         form.setPreCalStylus.Checked = False
         form.syncTime.Checked = True
-        form.setTZone.Text = "(GMT-08:00) Pacific Standard Time"
+        form.setTZone.Text = zone
         Dim rgu As String = Preview(1)
-        Assert.Contains("""GMT_OFFSET""=dword:000001E0", rgu)
-        ' Bias 480 minutes, then "Pacific Standard Time" in UTF-16.
-        Assert.Contains("""HomeDST""=dword:00000001" + vbCrLf + "[HKEY_LOCAL_MACHINE\Time]" + vbCrLf + "  ""TimeZoneInformation""=hex:E0,01,00,00,50,00,61,00", rgu)
+        Assert.Contains("""GMT_OFFSET""=dword:" + offset + vbCrLf + "  ""AppInfo""=hex:01,00,00,00,80,01,00,00," + index + ",", rgu)
+        ' Bias in minutes, the same as GMT_OFFSET, then the zone's name in UTF-16.
+        Assert.Contains("""HomeDST""=dword:00000001" + vbCrLf + "[HKEY_LOCAL_MACHINE\Time]" + vbCrLf + "  ""TimeZoneInformation""=hex:" + information, rgu)
         Assert.Contains("""NITZEnable""=dword:00000001", rgu)
         Assert.Contains("""SyncSystemTime""=dword:00000001", rgu)
     End Sub

@@ -415,16 +415,16 @@ L0:
                     Exit Select
                 Case "(GMT-05:00) Eastern Standard Time"
                     tzString = Form1.readResource("est.txt")
-                    returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Clock]", "GMT_OFFSET", "00000168", "dword:")
-                    returnString += writeEntry("AppInfo", "01,00,00,00,80,01,00,00,14,00,00,00,00,00,00,00,01,00,00,00,3A,01,00,\" + vbCrLf + "00,69,00,00,00,00,00,00,00,01,00,00,00", "hex:")
+                    returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Clock]", "GMT_OFFSET", "0000012C", "dword:")
+                    returnString += writeEntry("AppInfo", "01,00,00,00,80,01,00,00,23,00,00,00,00,00,00,00,01,00,00,00,3A,01,00,\" + vbCrLf + "00,69,00,00,00,00,00,00,00,01,00,00,00", "hex:")
                     returnString += writeEntry("AppState", "11", "hex:")
                     returnString += writeEntry("TZIndex", eventOn, "dword:")
                     returnString += writeEntry("HomeDST", "00000001", "dword:")
                     Exit Select
                 Case "(GMT-06:00) Central Standard Time"
                     tzString = Form1.readResource("cst.txt")
-                    returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Clock]", "GMT_OFFSET", "0000012C", "dword:")
-                    returnString += writeEntry("AppInfo", "01,00,00,00,80,01,00,00,23,00,00,00,00,00,00,00,01,00,00,00,3A,01,00,\" + vbCrLf + "00,69,00,00,00,00,00,00,00,01,00,00,00", "hex:")
+                    returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Clock]", "GMT_OFFSET", "00000168", "dword:")
+                    returnString += writeEntry("AppInfo", "01,00,00,00,80,01,00,00,14,00,00,00,00,00,00,00,01,00,00,00,3A,01,00,\" + vbCrLf + "00,69,00,00,00,00,00,00,00,01,00,00,00", "hex:")
                     returnString += writeEntry("AppState", "11", "hex:")
                     returnString += writeEntry("TZIndex", eventOn, "dword:")
                     returnString += writeEntry("HomeDST", "00000001", "dword:")
@@ -552,9 +552,9 @@ bail:
                     ' Tag "RingTone" goes to the ring tone key. Any other Tag is wrapped in braces
                     ' as a notification key name, so it must be the bare GUID.
                     If i.Tag <> "RingTone" Then
-                        returnString += writeReg("[HKEY_CURRENT_USER\ControlPanel\Notifications\{" + i.Tag.ToString + "}]", "Wave", i.SubItems(1).Text, "")
+                        returnString += writeReg("[HKEY_CURRENT_USER\ControlPanel\Notifications\{" + i.Tag.ToString + "}]", "Wave", i.SubItems(1).Text.Replace("\", "\\"), "")
                     Else
-                        returnString += writeReg("[HKEY_CURRENT_USER\ControlPanel\Sounds\RingTone0]", "Sound", i.SubItems(1).Text, "")
+                        returnString += writeReg("[HKEY_CURRENT_USER\ControlPanel\Sounds\RingTone0]", "Sound", i.SubItems(1).Text.Replace("\", "\\"), "")
                     End If
                 Next
 
@@ -792,12 +792,12 @@ bail:
             returnString += writeEntry("AutoRun", Form1.setAutoRunExe.Text.Replace("\", "\\"), "")
 
             Dim fname As String
-            ' Both names are relative, so the file lands in the process working directory, not in
-            ' the project folder.
+            ' The preview lands in the working directory, and a build's Config.txt in the project
+            ' folder, which compileRGU has created.
             If textonly Then
                 fname = "PersonalOEM-Config.txt"
             Else
-                fname = "Config.txt"
+                fname = OEM_FOLDER + Form1.projectFolder.Text + "\Config.txt"
             End If
             Dim writetomefile As StreamWriter
             Try
@@ -868,19 +868,19 @@ bail:
             Else
                 returnString += writeReg("[HKEY_LOCAL_MACHINE\ControlPanel\GPS Settings]", "Hide", "00000001", "dword:", "Hide GPS Settings")
             End If
-            ' Bytes are written as R,G,B,00. Hex gives "0" for zero, which is widened to "00"
-            ' here.
+            ' Bytes are written as R,G,B,00. Hex gives one digit below 16, which is widened to
+            ' two here.
             Dim R As String = Hex(Form1.setTapDots.BackColor.R)
             Dim G As String = Hex(Form1.setTapDots.BackColor.G)
             Dim B As String = Hex(Form1.setTapDots.BackColor.B)
-            If R = "0" Then
-                R = "00"
+            If R.Length = 1 Then
+                R = "0" + R
             End If
-            If G = "0" Then
-                G = "00"
+            If G.Length = 1 Then
+                G = "0" + G
             End If
-            If B = "0" Then
-                B = "00"
+            If B.Length = 1 Then
+                B = "0" + B
             End If
             returnString = returnString + writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Color]", "40", R + "," + G + "," + B + ",00", "hex:", "Tap and Hold Dots Color")
             returnString += writeReg("[HKEY_CURRENT_USER\Software\Microsoft\Today]", "Skin", Form1.setTodayTheme.Text.Replace("\", "\\"), "", "Today Theme")
@@ -950,9 +950,9 @@ bail:
                             End If
                         End If
                 End Select
-                ' Order is the item's 0-based position in tdyItems, written under whichever key
-                ' was emitted last for this item.
-                returnString += writeEntry("Order", fillDword(item2.Index), "dword:")
+                ' Order is the item's 0-based position in tdyItems, in hex, written under
+                ' whichever key was emitted last for this item.
+                returnString += writeEntry("Order", fillDword(Hex(item2.Index)), "dword:")
             Next
             ' Hide, Battery on Today and Always a clock map ShowTitleBarClock/LimitedClock to 0/1,
             ' 0/0 and 1/1. Any other text writes neither.
@@ -1010,10 +1010,9 @@ bail:
                             Form1.oemstatus.Text = Form1.oemstatus.Text + "---Created Shortcut file " + fileItem.Text + vbCrLf
                             Form1.oemstatus.ScrollToCaret()
                         Else
-                            ' Tag holds the source path. File.Copy without overwrite throws if the
-                            ' destination already exists, for example on a second build into the
-                            ' same folder.
-                            File.Copy(fileItem.Tag, OEM_FOLDER + Form1.projectFolder.Text + "\" + fileItem.Text)
+                            ' Tag holds the source path. A copy from an earlier build into the
+                            ' same folder is overwritten.
+                            File.Copy(fileItem.Tag, OEM_FOLDER + Form1.projectFolder.Text + "\" + fileItem.Text, True)
                             Form1.oemstatus.Text = Form1.oemstatus.Text + "---Copied file " + fileItem.Text
                             Form1.oemstatus.ScrollToCaret()
                         End If
@@ -1073,7 +1072,7 @@ bail:
                 If item.Checked Then
                     ' The subkey is 40C followed by the list position plus one, so row order in
                     ' buttonList decides which key is mapped. Unchecked rows write nothing.
-                    returnString = returnString + writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Shell\Keys\40C" + CStr(item.Index + 1) + "]", "@", item.SubItems(1).Text, "(Default)", "")
+                    returnString = returnString + writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Shell\Keys\40C" + CStr(item.Index + 1) + "]", "@", item.SubItems(1).Text.Replace("\", "\\"), "(Default)", "")
                 End If
             Next
             If Form1.lkey.Checked Then
@@ -1126,27 +1125,27 @@ bail:
         sw.WriteLine("<?xml version=""1.0"" encoding=""UTF-8"" standalone=""yes""?>")
         sw.WriteLine("<Items>")
         ' checked is written as "True" or "False" by CStr.
-        sw.WriteLine("<Item name=""" + Form1.projectName.Text + """ group=""" + Form1.projectGroup.Text + """ checked=""" + CStr(Form1.projectEnabled.Checked) + """>")
-        sw.WriteLine("<Tip>" + Form1.projectTip.Text + "</Tip>")
+        sw.WriteLine("<Item name=""" + System.Security.SecurityElement.Escape(Form1.projectName.Text) + """ group=""" + System.Security.SecurityElement.Escape(Form1.projectGroup.Text) + """ checked=""" + CStr(Form1.projectEnabled.Checked) + """>")
+        sw.WriteLine("<Tip>" + System.Security.SecurityElement.Escape(Form1.projectTip.Text) + "</Tip>")
         sw.WriteLine("<Guid type=""p"">" + OEM_Guid + "</Guid>")
         If Form1.projectAuthor.Text <> "" Then
-            sw.WriteLine("<OEMAuthor>" + Form1.projectAuthor.Text + "</OEMAuthor>")
+            sw.WriteLine("<OEMAuthor>" + System.Security.SecurityElement.Escape(Form1.projectAuthor.Text) + "</OEMAuthor>")
         End If
 
         If Form1.projectDate.Text <> "" Then
-            sw.WriteLine("<OEMDate>" + Form1.projectDate.Text + "</OEMDate>")
+            sw.WriteLine("<OEMDate>" + System.Security.SecurityElement.Escape(Form1.projectDate.Text) + "</OEMDate>")
         End If
 
         If Form1.projectVersion.Text <> "" Then
-            sw.WriteLine("<OEMVersion>" + Form1.projectVersion.Text + "</OEMVersion>")
+            sw.WriteLine("<OEMVersion>" + System.Security.SecurityElement.Escape(Form1.projectVersion.Text) + "</OEMVersion>")
         End If
 
         If Form1.projectAppVersion.Text <> "" Then
-            sw.WriteLine("<AppVersion>" + Form1.projectAppVersion.Text + "</AppVersion>")
+            sw.WriteLine("<AppVersion>" + System.Security.SecurityElement.Escape(Form1.projectAppVersion.Text) + "</AppVersion>")
         End If
 
         If Form1.projectWebsite.Text <> "" Then
-            sw.WriteLine("<AppAuthorURL>" + Form1.projectWebsite.Text + "</AppAuthorURL>")
+            sw.WriteLine("<AppAuthorURL>" + System.Security.SecurityElement.Escape(Form1.projectWebsite.Text) + "</AppAuthorURL>")
         End If
         sw.WriteLine("</Item>")
         sw.WriteLine("</Items>")
@@ -1424,7 +1423,7 @@ bail:
         cab.WriteLine("cd " + """" + OEM_FOLDER + """")
         ' This path is relative to OEM_FOLDER. The batch file itself is written to the working
         ' directory on every build, textOnly included.
-        cab.WriteLine("..\Tools\buildDSM.exe " + Form1.projectFolder.Text)
+        cab.WriteLine("..\Tools\buildDSM.exe """ + Form1.projectFolder.Text + """")
         'Tools folder may need to be changved to your location!'
 
         cab.Flush()
@@ -1749,12 +1748,14 @@ bail:
                                             If item2.GetType Is GetType(TextBox) Then
                                                 If item2.multiline = True Then
                                                     ' Splitting on "," yields two-digit pieces, each
-                                                    ' decoded on its own. The result is appended to
-                                                    ' whatever the box already holds.
+                                                    ' decoded on its own, less the "00" byte that
+                                                    ' StringToHex puts after each character. The
+                                                    ' result is appended to whatever the box already
+                                                    ' holds.
                                                     Dim things() As String = Split(line2.setTo, ",")
                                                     Dim item4 As String
                                                     For Each item4 In things
-                                                        item2.Text = item2.Text & HexToString(item4)
+                                                        If item4 <> "00" Then item2.Text = item2.Text & HexToString(item4)
                                                     Next
                                                 Else
                                                     item2.text = line2.setTo
