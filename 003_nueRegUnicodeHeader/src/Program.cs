@@ -12,14 +12,14 @@ namespace nueRegUnicodeHeader
             // Any other argument count prints usage and writes nothing.
             if (args.Length == 2)
             {
-                cleanDir(args[0], args[1]);
+                addRegHeader(args[0], args[1]);
             }
             else
             {
                 Console.WriteLine("usage: nueRegUnicodeHeader.exe file output");
             }
         }
-        static private void cleanDir(string infile, string outfile)
+        static private void addRegHeader(string infile, string outfile)
         {
             // Any read or write failure is reported as one console line and the program still
             // exits normally.
@@ -29,7 +29,7 @@ namespace nueRegUnicodeHeader
                 // ASCIIEncoding turns any byte above 0x7F into '?', so the input must be pure
                 // ASCII or those characters are lost.
                 TextReader tr = new StreamReader(infile, new ASCIIEncoding());
-                string d3d = tr.ReadToEnd();
+                string regText = tr.ReadToEnd();
                 tr.Close();
                 tr.Dispose();
 
@@ -39,7 +39,7 @@ namespace nueRegUnicodeHeader
                 Console.WriteLine("Writing RegHeader: " + outfile);
                 tw.WriteLine("REGEDIT4");
                 Console.WriteLine("Writing Data: " + outfile);
-                tw.Write(d3d);
+                tw.Write(regText);
                 Console.WriteLine("Writing EndLine: " + outfile);
                 // Ends the last line of data and adds a blank line after it.
                 tw.WriteLine("");
