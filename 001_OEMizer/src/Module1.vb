@@ -59,14 +59,12 @@ Module Module1
 
     Public Function HexToString(ByVal HexToStr As String) As String
         Dim i As Long
-        Dim StrTmp1 As String
         Dim HexToStr1 As String = ""
         ' Reads two hex digits at positions 1, 4, 7 and so on, skipping one separator between
         ' pairs. Example: "41,42" gives "AB". Val turns unparsable digits into 0, which gives
         ' Chr(0).
         For i = 1 To Len(HexToStr) Step 3
-            StrTmp1 = Chr(Val("&H" & (Mid(HexToStr, CInt(i), 2))))
-            HexToStr1 = HexToStr1 & StrTmp1
+            HexToStr1 = HexToStr1 & Chr(Val("&H" & Mid(HexToStr, i, 2)))
         Next
         Return HexToStr1
     End Function
@@ -78,7 +76,7 @@ Module Module1
         ' first, as in UTF-16LE for codes up to FF. Example: "AB" gives "41,00,42,00". An empty
         ' input returns "".
         For i = 1 To StrToHex.Length
-            str1 = Hex(Asc(Mid(StrToHex, CInt(i), 1)))
+            str1 = Hex(Asc(Mid(StrToHex, i, 1)))
             If str1.Length() = 1 Then
                 str1 = "0" + str1
             End If
@@ -94,17 +92,13 @@ Module Module1
     End Function
     Public Function splitHex(ByVal inString As String, ByVal whereToSplit As Integer, ByVal wheretosplit2 As Integer) As String
 
-        Dim temp As String = inString
         Dim i As Integer
-        Dim j As Integer
-        Dim stringbuild As String
         ' Each byte takes three characters ("XX,"), hence the * 3. The first line holds
         ' whereToSplit bytes and later lines hold wheretosplit2 bytes. Every line but the last
         ' ends with "\", CRLF and an indent, so the .reg parser reads one value. Example with 23
         ' and 25: 100 bytes become lines of 23, 25, 25, 25 and 2. The input must hold at least
         ' whereToSplit * 3 characters or Substring throws.
-        stringbuild = inString.Substring(0, whereToSplit * 3) + "\" + vbCrLf + "      "
-        splitHex = stringbuild
+        splitHex = inString.Substring(0, whereToSplit * 3) + "\" + vbCrLf + "      "
         Dim tempstring As String = ""
         inString = inString.Substring(whereToSplit * 3)
         While inString.Length > whereToSplit * 3
@@ -117,8 +111,6 @@ L0:
         splitHex = splitHex + inString.Substring(i, inString.Length - i)
     End Function
     Public Function fillHex(ByVal inString As String, ByVal maxChars As Integer) As String
-        Dim returnString As String
-
         Dim temp As String = ""
         ' Pads with ",00" until the text reaches at least maxChars - 3 characters. Example for
         ' maxChars 216: an empty input gets 71 pads plus the leading "00", 215 characters, which
@@ -132,9 +124,7 @@ L0:
         If inString = "" Then
             inString = "00"
         End If
-        temp = inString + temp
-        returnString = temp
-        Return returnString
+        Return inString + temp
     End Function
     Public Function fillDword(ByVal instring As String) As String
 
@@ -833,9 +823,7 @@ bail:
         If destination = "\Windows\" Then
             Return ""
         End If
-        Dim returnString As String
-        returnString = "Directory(""" + destination + """):-File(""" + fname + """,""\Windows\" + fname + """)" + vbCrLf
-        Return returnString
+        Return "Directory(""" + destination + """):-File(""" + fname + """,""\Windows\" + fname + """)" + vbCrLf
     End Function
     Public Function rguToday() As String
         Dim returnString As String = ""
