@@ -497,7 +497,7 @@ bail:
     End Function
     Public Function rguSounds() As String
         Dim returnString As String = ""
-        Dim everythingMuted As String = allmute
+        Dim muteFlags As String = allmute
         If Form1.navPanel.Items(4).Checked Then
             Form1.oemstatus.Text = Form1.oemstatus.Text + "Adding Personal->Sound & Notifications Settings To RGU..."
             Form1.oemstatus.ScrollToCaret()
@@ -505,21 +505,19 @@ bail:
             ' programs give 6. Combinations not listed here (events alone, alarms alone, events
             ' with alarms) keep allmute.
             If Form1.setSoundEvents.Checked = True And Form1.setSoundPrograms.Checked = True And Form1.setSoundAlarms.Checked = True Then
-                everythingMuted = AllOn
+                muteFlags = AllOn
             ElseIf Form1.setSoundEvents.Checked = True And Form1.setSoundPrograms.Checked = True Then
-                everythingMuted = eventAndProgramOn
+                muteFlags = eventAndProgramOn
             ElseIf Form1.setSoundEvents.Checked = False And Form1.setSoundPrograms.Checked = True And Form1.setSoundAlarms.Checked = True Then
-                everythingMuted = programAndNotifyOn
+                muteFlags = programAndNotifyOn
             ElseIf Form1.setSoundEvents.Checked = False And Form1.setSoundPrograms.Checked = True And Form1.setSoundAlarms.Checked = False Then
-                everythingMuted = programOn
+                muteFlags = programOn
             ElseIf Form1.setSoundEvents.Checked = False And Form1.setSoundPrograms.Checked = False And Form1.setSoundAlarms.Checked = False Then
-                everythingMuted = allmute
+                muteFlags = allmute
             End If
-            Dim selectedView As String
-            returnString = returnString + writeReg("[HKEY_CURRENT_USER\ControlPanel\Volume]", "Mute", everythingMuted, "dword:")
-            selectedView = Form1.setSoundTaps.Text
+            returnString = returnString + writeReg("[HKEY_CURRENT_USER\ControlPanel\Volume]", "Mute", muteFlags, "dword:")
             ' Text other than Off, Soft or Loud writes no Screen entry.
-            Select Case selectedView
+            Select Case Form1.setSoundTaps.Text
                 Case "Off"
                     returnString = returnString + writeEntry("Screen", keyMute, "dword:")
                 Case "Soft"
@@ -527,8 +525,7 @@ bail:
                 Case "Loud"
                     returnString = returnString + writeEntry("Screen", keyOnLoud, "dword:")
             End Select
-            selectedView = Form1.setSoundHardbuttons.Text
-            Select Case selectedView
+            Select Case Form1.setSoundHardbuttons.Text
                 Case "Off"
                     returnString = returnString + writeEntry("Key", keyMute, "dword:")
                 Case "Soft"
@@ -538,13 +535,13 @@ bail:
             End Select
 
             If Form1.setIndividualSounds.Checked Then
-                For Each i As ListViewItem In Form1.soundList.Items
+                For Each sound As ListViewItem In Form1.soundList.Items
                     ' Tag "RingTone" goes to the ring tone key. Any other Tag is wrapped in braces
                     ' as a notification key name, so it must be the bare GUID.
-                    If i.Tag <> "RingTone" Then
-                        returnString += writeReg("[HKEY_CURRENT_USER\ControlPanel\Notifications\{" + i.Tag.ToString + "}]", "Wave", i.SubItems(1).Text.Replace("\", "\\"), "")
+                    If sound.Tag <> "RingTone" Then
+                        returnString += writeReg("[HKEY_CURRENT_USER\ControlPanel\Notifications\{" + sound.Tag.ToString + "}]", "Wave", sound.SubItems(1).Text.Replace("\", "\\"), "")
                     Else
-                        returnString += writeReg("[HKEY_CURRENT_USER\ControlPanel\Sounds\RingTone0]", "Sound", i.SubItems(1).Text.Replace("\", "\\"), "")
+                        returnString += writeReg("[HKEY_CURRENT_USER\ControlPanel\Sounds\RingTone0]", "Sound", sound.SubItems(1).Text.Replace("\", "\\"), "")
                     End If
                 Next
 
@@ -599,7 +596,7 @@ bail:
             Form1.oemstatus.ScrollToCaret()
             If Form1.setAutoAnswer.Checked = True Then
                 returnString += writeReg("[HKEY_CURRENT_USER\ControlPanel\PhoneExtendFunction\CDMA]", "AutoPick", "00000001", "dword:", "Phone AutoAnswer")
-                returnString = returnString + writeEntry("AutoPick_RingTimes", (fillDword(Form1.setAutoAnswerRings.Text)), "dword:") + addComment()
+                returnString = returnString + writeEntry("AutoPick_RingTimes", fillDword(Form1.setAutoAnswerRings.Text), "dword:") + addComment()
             Else
                 returnString += writeReg("[HKEY_CURRENT_USER\ControlPanel\PhoneExtendFunction\CDMA]", "AutoPick", allmute, "dword:", "Phone AutoAnswer")
             End If
