@@ -872,72 +872,70 @@ bail:
             returnString += writeEntry("UpdateFlag", "00000001", "dword:")
             returnString += writeEntry("Restriction", programOn, "dword:")
 
-            Dim registryName As String
-            For Each item2 As ListViewItem In Form1.tdyItems.Items
-                registryName = item2.Text
+            For Each todayItem As ListViewItem In Form1.tdyItems.Items
                 ' Built-in items have quoted subkey names under Today\Items, and "Date" lives on
                 ' the Today key itself. Items tagged "(Imported)" use their text unquoted.
-                Select Case registryName
+                Select Case todayItem.Text
                     Case "Date"
-                        If item2.Checked Then
+                        If todayItem.Checked Then
                             returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today]", "Date", "00000001", "dword:")
                         Else
                             returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today]", "Date", allmute, "dword:")
                         End If
                     Case "Inbox"
-                        If item2.Checked Then
+                        If todayItem.Checked Then
                             returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\""Inbox""]", "Enabled", "00000001", "dword:")
                         Else
                             returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\""Inbox""]", "Enabled", allmute, "dword:")
                         End If
                     Case "Messaging"
-                        If item2.Checked Then
+                        If todayItem.Checked Then
                             returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\""Messaging""]", "Enabled", "00000001", "dword:")
                         Else
                             returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\""Messaging""]", "Enabled", allmute, "dword:")
                         End If
                     Case "Owner Info"
-                        If item2.Checked Then
+                        If todayItem.Checked Then
                             returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\""Owner Info""]", "Enabled", "00000001", "dword:")
                         Else
                             returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\""Owner Info""]", "Enabled", allmute, "dword:")
                         End If
                     Case "Wireless"
-                        If item2.Checked Then
+                        If todayItem.Checked Then
                             returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\""Wireless""]", "Enabled", "00000001", "dword:")
                         Else
                             returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\""Wireless""]", "Enabled", allmute, "dword:")
                         End If
                     Case "Calendar"
-                        If item2.Checked Then
+                        If todayItem.Checked Then
                             returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\""Calendar""]", "Enabled", "00000001", "dword:")
                         Else
                             returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\""Calendar""]", "Enabled", allmute, "dword:")
                         End If
                     Case "Tasks"
-                        If item2.Checked Then
+                        If todayItem.Checked Then
                             returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\""Tasks""]", "Enabled", "00000001", "dword:")
                         Else
                             returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\""Tasks""]", "Enabled", allmute, "dword:")
                         End If
                     Case "Device Lock"
-                        If item2.Checked Then
+                        If todayItem.Checked Then
                             returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\""Device Lock""]", "Enabled", "00000001", "dword:")
                         Else
                             returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\""Device Lock""]", "Enabled", allmute, "dword:")
                         End If
                     Case Else
-                        If item2.Tag = "(Imported)" Then
-                            If item2.Checked Then
-                                returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\" + item2.Text + "]", "Enabled", "00000001", "dword:")
+                        If todayItem.Tag = "(Imported)" Then
+                            If todayItem.Checked Then
+                                returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\" + todayItem.Text + "]", "Enabled", "00000001", "dword:")
                             Else
-                                returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\" + item2.Text + "]", "Enabled", allmute, "dword:")
+                                returnString += writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\" + todayItem.Text + "]", "Enabled", allmute, "dword:")
                             End If
                         End If
                 End Select
                 ' Order is the item's 0-based position in tdyItems, in hex, written under
                 ' whichever key was emitted last for this item.
-                returnString += writeEntry("Order", fillDword(Hex(item2.Index)), "dword:")
+                returnString += writeEntry("Order", fillDword(Hex(todayItem.Index)), "dword:")
             Next
             ' Hide, Battery on Today and Always a clock map ShowTitleBarClock/LimitedClock to 0/1,
             ' 0/0 and 1/1. Any other text writes neither.
