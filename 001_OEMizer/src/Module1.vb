@@ -1089,16 +1089,16 @@ bail:
     Public Function cleanProvxml(ByVal intext As String) As String
         ' Removes the wrapper tags, so pasted provisioning text sits inside the single wrapper
         ' rguPROVXML writes.
-        Dim test As String = intext.Replace(PROVXML_START, "")
-        test = test.Replace(PROVXML_END, "")
-        Return test
+        Dim cleaned As String = intext.Replace(PROVXML_START, "")
+        cleaned = cleaned.Replace(PROVXML_END, "")
+        Return cleaned
 
     End Function
     Public Function cleanReg(ByVal intext As String) As String
         ' Only a ";" prefix is added; the rest of the text is kept as typed.
-        Dim test As String = intext.Replace("REGEDIT4", ";REGEDIT4")
-        test = test.Replace("Windows Registry Editor Version 5", ";Windows Registry Editor Version 5")
-        Return test
+        Dim cleaned As String = intext.Replace("REGEDIT4", ";REGEDIT4")
+        cleaned = cleaned.Replace("Windows Registry Editor Version 5", ";Windows Registry Editor Version 5")
+        Return cleaned
     End Function
     Public Sub createOption()
         ' Encoding.UTF8 writes a byte-order mark before the declaration. The project folder must
