@@ -1155,8 +1155,7 @@ bail:
 
             If Form1.navPanel.Items(14).Checked Then
                 For Each pop As ListViewItem In Form1.popList.Items
-                    Dim popAccount As String = ""
-                    popAccount = Form1.readResource("zzmxip_imapNpop_100.provxml")
+                    Dim popAccount As String = Form1.readResource("zzmxip_imapNpop_100.provxml")
                     ' Each account gets its own fresh GUID, independent of OEM_Guid.
                     popAccount = popAccount.Replace("%GUID%", System.Guid.NewGuid.ToString())
                     popAccount = popAccount.Replace("%serviceName%", pop.SubItems(0).Text)
@@ -1198,13 +1197,13 @@ bail:
             End If
             If Form1.navPanel.Items(7).Checked And Form1.speedDial.Checked Then
                 Dim currentSD As String = ""
-                For Each tdy As ListViewItem In Form1.sdList.Items
+                For Each sdEntry As ListViewItem In Form1.sdList.Items
                     currentSD = Form1.readResource("zzmxip_speedDial_100.provxml")
 
-                    currentSD = currentSD.Replace("%name%", tdy.Text)
-                    currentSD = currentSD.Replace("%key%", tdy.SubItems(1).Text)
+                    currentSD = currentSD.Replace("%name%", sdEntry.Text)
+                    currentSD = currentSD.Replace("%key%", sdEntry.SubItems(1).Text)
                     ' Only "-", "(" and ")" are removed; spaces and dots stay.
-                    currentSD = currentSD.Replace("%phone%", CStr(tdy.SubItems(2).Text.Replace("-", "").Replace("(", "").Replace(")", "")))
+                    currentSD = currentSD.Replace("%phone%", sdEntry.SubItems(2).Text.Replace("-", "").Replace("(", "").Replace(")", ""))
                     sw.WriteLine(currentSD)
                 Next
             End If
@@ -1252,8 +1251,7 @@ bail:
                         provider = provider + "CDMA1X"
 
                 End Select
-                Dim disableData As String = ""
-                disableData = Form1.readResource("zzmxip_disableData_100.provxml")
+                Dim disableData As String = Form1.readResource("zzmxip_disableData_100.provxml")
 
                 disableData = disableData.Replace("%connectionName%", provider)
                 sw.WriteLine(disableData)
@@ -1261,8 +1259,7 @@ bail:
 
             If Form1.navPanel.Items(15).Checked Then
                 For Each exchange As ListViewItem In Form1.exchangeList.Items
-                    Dim exchangeAccount As String = ""
-                    exchangeAccount = Form1.readResource("zzmxip_mail2web_100.provxml")
+                    Dim exchangeAccount As String = Form1.readResource("zzmxip_mail2web_100.provxml")
                     exchangeAccount = exchangeAccount.Replace("%user%", exchange.SubItems(0).Text)
                     exchangeAccount = exchangeAccount.Replace("%server%", exchange.SubItems(1).Text)
                     exchangeAccount = exchangeAccount.Replace("%domain%", exchange.SubItems(2).Text)
