@@ -1418,9 +1418,8 @@ bail:
         Dim setItems(5000) As setting
         For Each item In Form1.SplitContainer2.Panel2.Controls
             If item.GetType Is GetType(Panel) Then
-                Dim group2 As Object = item
-                For Each item2 In group2.Controls
-                    group = group2.tag ' get panel name'
+                For Each item2 In item.Controls
+                    group = item.tag ' get panel name'
                     ' Panels tagged "Files" are not saved.
                     If group <> "Files" Then
                         If item2.GetType Is GetType(TrackBar) Then
@@ -1601,10 +1600,9 @@ bail:
         ' Without the ini nothing is loaded, and controls keep their designer values.
         If File.Exists("OEMizer.ini") Then 'Check if ini file exists first
             Dim i As Integer = 0
-            Dim configWhat As String = ""
             Dim sr As StreamReader
             Dim line As String
-            Dim configWho As String
+            Dim panelGroup As String
             Dim group As String = ""
             Dim item As Object
 
@@ -1715,12 +1713,11 @@ bail:
 
                         For Each item In Form1.SplitContainer2.Panel2.Controls
                             If item.GetType Is GetType(Panel) Then
-                                Dim group2 As Object = item
-                                For Each item2 In group2.Controls
-                                    configWho = group2.tag
+                                For Each item2 In item.Controls
+                                    panelGroup = item.tag
                                     ' Matches on control name plus panel Tag, the same pair
                                     ' saveSettings wrote.
-                                    If item2.name = line2.name And line2.group = configWho Then
+                                    If item2.name = line2.name And line2.group = panelGroup Then
                                         If item2.GetType Is GetType(TrackBar) Then
                                             item2.value = line2.setTo
                                             i += 1
@@ -1732,10 +1729,10 @@ bail:
                                                     ' StringToHex puts after each character. The
                                                     ' result is appended to whatever the box already
                                                     ' holds.
-                                                    Dim things() As String = Split(line2.setTo, ",")
-                                                    Dim item4 As String
-                                                    For Each item4 In things
-                                                        If item4 <> "00" Then item2.Text = item2.Text & HexToString(item4)
+                                                    Dim pieces() As String = Split(line2.setTo, ",")
+                                                    Dim piece As String
+                                                    For Each piece In pieces
+                                                        If piece <> "00" Then item2.Text = item2.Text & HexToString(piece)
                                                     Next
                                                 Else
                                                     item2.text = line2.setTo
